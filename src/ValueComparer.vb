@@ -13,18 +13,18 @@ Public Class ValueComparer
     End Function
     Public Shared Function CompareByte(ByRef byteA As Integer, ByRef byteB As Integer) As Integer
         CompareByte = 0
-        If CType(byteA, Integer) > CType(byteB, Integer) Then CompareByte = 1
-        If CType(byteA, Integer) < CType(byteB, Integer) Then CompareByte = -1
+        If byteA > byteB Then CompareByte = 1
+        If byteA < byteB Then CompareByte = -1
     End Function
     Public Shared Function CompareInt(ByRef intA As Integer, ByRef intB As Integer) As Integer
         CompareInt = 0
-        If CType(intA, Integer) > CType(intB, Integer) Then CompareInt = 1
-        If CType(intA, Integer) < CType(intB, Integer) Then CompareInt = -1
+        If intA > intB Then CompareInt = 1
+        If intA < intB Then CompareInt = -1
     End Function
     Public Shared Function CompareLong(ByRef longA As Long, ByRef longB As Long) As Integer
         CompareLong = 0
-        If CType(longA, Long) > CType(longB, Long) Then CompareLong = 1
-        If CType(longA, Long) < CType(longB, Long) Then CompareLong = -1
+        If longA > longB Then CompareLong = 1
+        If longA < longB Then CompareLong = -1
     End Function
 
     ''' <summary>
